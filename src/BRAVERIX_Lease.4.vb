@@ -383,27 +383,27 @@ Partial Public Class BRAVERIX_Lease
     End Sub
 
     ''' <summary>
-    ''' Handles four cases, depending on whether this box is blank and whether Tnt8 is blank. Only a
-    ''' nonblank box with a nonblank Tnt8 reaches the date checks.
+    ''' Handles four cases, depending on whether this box is blank and whether Tnt9 is blank. Only a
+    ''' nonblank box with a nonblank Tnt9 reaches the date checks.
     ''' </summary>
     Private Sub Tx39_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx39.Validating
 
         ' Cleared first so that Tnt9_BD keeps a value only when the date passes every check below.
         Tnt9_BD = ""                            '9th Occupant's Birth Date
 
-        ' Case one: the box is blank but Tnt8 holds a name. The box is left as it is and focus is
+        ' Case one: the box is blank but Tnt9 holds a name. The box is left as it is and focus is
         ' asked for again.
-        If Tx39.Text.Trim = "" And Tnt8.Trim <> "" Then
-            MsgBox("Member #8 - Birth Date must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+        If Tx39.Text.Trim = "" And Tnt9.Trim <> "" Then
+            MsgBox("Member #9 - Birth Date must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
             Tx39.Focus()
-        ElseIf Tx39.Text.Trim <> "" And Tnt8.Trim = "" Then
+        ElseIf Tx39.Text.Trim <> "" And Tnt9.Trim = "" Then
             Tx39.Text = ""
             Tx39.MaxLength = 10
             Tx39.ForeColor = Color.Black
 
-            MsgBox("Member #8 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+            MsgBox("Member #9 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
             Tx3.Focus()
-        ElseIf Tx39.Text.Trim = "" And Tnt8.Trim = "" Then
+        ElseIf Tx39.Text.Trim = "" And Tnt9.Trim = "" Then
             Tx39.Text = ""
             Tx39.MaxLength = 10
             Tx39.ForeColor = Color.Black
@@ -412,7 +412,7 @@ Partial Public Class BRAVERIX_Lease
             ' The Mid positions below assume exactly eight characters. For example, a
             ' seven-character entry is rejected before any date test is made.
             If Len(Trim(Tx39.Text)) <> 8 Then
-                MsgBox("Member #8 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+                MsgBox("Member #9 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
                 Tx39.Text = ""
 
                 If Tx39.CanFocus = True Then
@@ -435,7 +435,7 @@ Partial Public Class BRAVERIX_Lease
                     Tx39.Text = Mid(Tx39.Text, 1, 2) & "/" & Mid(Tx39.Text, 3, 2) & "/" & Mid(Tx39.Text, 5, 4)
                     Tx39.ForeColor = Color.Black
                 Else
-                    MsgBox("Member #8 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+                    MsgBox("Member #9 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
                     Tx39.Text = ""
 
                     If Tx39.CanFocus = True Then
@@ -588,24 +588,24 @@ Partial Public Class BRAVERIX_Lease
     End Sub
 
     ''' <summary>
-    ''' Uses the same four-case logic as Tx39_Validating, with the same test on Tnt8 and the same
-    ''' message text. The accepted digits are stored in Tnt10_BD.
+    ''' Uses the same four-case logic as Tx39_Validating, testing Tnt10 and speaking of member #10.
+    ''' The accepted digits are stored in Tnt10_BD.
     ''' </summary>
     Private Sub Tx42_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx42.Validating
 
         Tnt10_BD = ""                            '10th Occupant's Birth Date
 
-        If Tx42.Text.Trim = "" And Tnt8.Trim <> "" Then
-            MsgBox("Member #8 - Birth Date must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+        If Tx42.Text.Trim = "" And Tnt10.Trim <> "" Then
+            MsgBox("Member #10 - Birth Date must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
             Tx42.Focus()
-        ElseIf Tx42.Text.Trim <> "" And Tnt8.Trim = "" Then
+        ElseIf Tx42.Text.Trim <> "" And Tnt10.Trim = "" Then
             Tx42.Text = ""
             Tx42.MaxLength = 10
             Tx42.ForeColor = Color.Black
 
-            MsgBox("Member #8 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+            MsgBox("Member #10 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
             Tx3.Focus()
-        ElseIf Tx42.Text.Trim = "" And Tnt8.Trim = "" Then
+        ElseIf Tx42.Text.Trim = "" And Tnt10.Trim = "" Then
             Tx42.Text = ""
             Tx42.MaxLength = 10
             Tx42.ForeColor = Color.Black
@@ -614,7 +614,7 @@ Partial Public Class BRAVERIX_Lease
             ' Entries that are not exactly eight characters are rejected before the Mid-based
             ' rearrangement.
             If Len(Trim(Tx42.Text)) <> 8 Then
-                MsgBox("Member #8 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+                MsgBox("Member #10 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
                 Tx42.Text = ""
 
                 If Tx42.CanFocus = True Then
@@ -630,7 +630,7 @@ Partial Public Class BRAVERIX_Lease
                     Tx42.Text = Mid(Tx42.Text, 1, 2) & "/" & Mid(Tx42.Text, 3, 2) & "/" & Mid(Tx42.Text, 5, 4)
                     Tx42.ForeColor = Color.Black
                 Else
-                    MsgBox("Member #8 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
+                    MsgBox("Member #10 - Birth Date is not a valid date!", MsgBoxStyle.Exclamation, " Entry Validation ...")
                     Tx42.Text = ""
 
                     If Tx42.CanFocus = True Then

@@ -35,7 +35,7 @@ Public Class BRAVERIX_ProjSel
             ' ************************************************
 
             ListBox1.Items.Clear()
-            Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             con = New OleDbConnection(Sql)
             Sql = "Select * From [Proj]"
             cmd = New OleDbCommand(Sql, con)
@@ -83,7 +83,7 @@ Public Class BRAVERIX_ProjSel
         ' If no row matches, the project variables hold only what Clr_Proj_Var left in them.
         Call Clr_Proj_Var()
 
-        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
         TDBConnection = New OleDbConnection(Sql)
         Sql = "Select * From [Proj]"
         Sql = Sql & "Where ID = ? "
@@ -214,7 +214,7 @@ Public Class BRAVERIX_ProjSel
         ' Spaces are encoded as %20 only in the help project path, while the executable path keeps
         ' its raw form.
         AP = Replace(App_Path.Trim, " ", "%20")
-        Process.Start(App_Path & "\HM2GO.EXE", " /P:8810 /T:0 /PRJ:" & AP & "\help\index.html?help_project_selection.htm")
+        Process.Start(App_Path & "/HM2GO.EXE", " /P:8810 /T:0 /PRJ:" & AP & "\help\index.html?help_project_selection.htm")
 
     End Sub
 

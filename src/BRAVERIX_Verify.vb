@@ -40,12 +40,12 @@ Module BRAVERIX_Verify
         R_Num2 = 0
         R_Num3 = 0
         'Determine if the System Information file has been created. 
-        If System.IO.File.Exists(App_Path & "\RRHAINSYS.MDB") = False Then
+        If System.IO.File.Exists(App_Path & "/RRHAINSYS.MDB") = False Then
             'The .ini file has not been created. If this is the first time that you are using this software
             'Than this next line is not needed. It is needed at this point to create the database file. It is needed
             'during the first time running the software. From this point on we will check for this existance before 
             'loading this next line of code.
-            If System.IO.File.Exists(App_Path & "\FHASYS.DLL") = False Then
+            If System.IO.File.Exists(App_Path & "/FHASYS.DLL") = False Then
                 ' The flag is in place before the modal setup dialog opens. ShowDialog blocks
                 ' until that dialog closes, so nothing below runs while first-time setup is on
                 ' screen.
@@ -53,7 +53,7 @@ Module BRAVERIX_Verify
                 BRAVERIX_Setup.ShowDialog() 'Set up Form
             Else
                 'Use if Converting
-                If System.IO.File.Exists(App_Path & "\RRHAINSYS.M03") = False Then
+                If System.IO.File.Exists(App_Path & "/RRHAINSYS.M03") = False Then
                     ' End stops the whole process at once, so no later phase runs. The program
                     ' cannot start until the .M03 template is put back.
                     MessageBox.Show("Indiana Lease Master files are missing!", "Converting SYS Information ...", MessageBoxButtons.OK)
@@ -62,7 +62,7 @@ Module BRAVERIX_Verify
                 ' Two-argument File.Copy throws if the target exists; the outer check has already
                 ' found RRHAINSYS.MDB absent. The copy must come before Save_SYS_File because that
                 ' routine opens this file to add the first row.
-                System.IO.File.Copy(App_Path & "\RRHAINSYS.M03", App_Path & "\RRHAINSYS.MDB")
+                System.IO.File.Copy(App_Path & "/RRHAINSYS.M03", App_Path & "/RRHAINSYS.MDB")
                 ' Fills LAN and the R_ globals from the comma-separated FHASYS.DLL. Save_SYS_File
                 ' then writes them as the first Sys_Info row.
                 Read_Dll_File()
@@ -73,10 +73,9 @@ Module BRAVERIX_Verify
             Load_SYS_File()
         End If
         'Update Project Database
-        If System.IO.File.Exists(App_Path & "\PROJECTINFO.MDB") = False Then
-            ' Windows file names ignore case, so this ProjInfo.MDB is the same file that
-            ' Conv_Proj_Info opens as PROJINFO.MDB.
-            If System.IO.File.Exists(App_Path & "\ProjInfo.MDB") = False Then
+        If System.IO.File.Exists(App_Path & "/PROJECTINFO.MDB") = False Then
+            ' This is the same PROJINFO.MDB that Conv_Proj_Info opens.
+            If System.IO.File.Exists(App_Path & "/PROJINFO.MDB") = False Then
                 'not used in conversion
                 MessageBox.Show("Indiana Master files are missing!", "Converting Project Information ...", MessageBoxButtons.OK)
                 End
@@ -107,13 +106,13 @@ Module BRAVERIX_Verify
             End If
         End If
         'Update Tenant Database
-        If System.IO.File.Exists(App_Path & "\RRHAINTNTINFO.MDB") = False Then
+        If System.IO.File.Exists(App_Path & "/RRHAINTNTINFO.MDB") = False Then
             ' With neither the new nor the older tenant file present, the blank template is copied
             ' in as an empty tenant database. The first tenant saved later therefore gets Tnt_ID
             ' 1.
-            If System.IO.File.Exists(App_Path & "\TntInfo.MDB") = False Then
+            If System.IO.File.Exists(App_Path & "/TntInfo.MDB") = False Then
                 'not used in conversion. 
-                System.IO.File.Copy(App_Path & "\RRHAINTNTINFO.M03", App_Path & "\RRHAINTNTINFO.MDB")
+                System.IO.File.Copy(App_Path & "/RRHAINTNTINFO.M03", App_Path & "/RRHAINTNTINFO.MDB")
             Else
                 ' Only the older TntInfo.MDB exists. Its rows move into a fresh copy of the
                 ' template that has the extra columns.
@@ -145,7 +144,7 @@ Module BRAVERIX_Verify
         Dim currentRow As String()
         'Loop through the fields in the file. 
         'Any line that cannot be read is skipped.
-        Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(App_Path & "\FHASYS.DLL")
+        Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(App_Path & "/FHASYS.DLL")
             ' Delimited mode with a comma delimiter. TextFieldParser honours quoted fields by
             ' default, so a comma inside quotes stays within one field.
             MyReader.TextFieldType = FileIO.FieldType.Delimited
@@ -202,7 +201,7 @@ Module BRAVERIX_Verify
             Dim myTable As DataTable
             Dim myRow As DataRow
             Dim strSql As String
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINSYS.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINSYS.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using conn As New OleDbConnection(strSql)
                 da = New OleDbDataAdapter
                 strSql = "Select * From Sys_Info"
@@ -257,7 +256,7 @@ Module BRAVERIX_Verify
             Dim cmd As OleDbCommand
             Dim dr As OleDbDataReader
             Dim strSql As String
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINSYS.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINSYS.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             conn = New OleDbConnection(strSql)
             strSql = "Select * From [Sys_Info]"
             cmd = New OleDbCommand(strSql, conn)
@@ -317,7 +316,7 @@ Module BRAVERIX_Verify
             Dim conn2 As OleDbConnection
             Dim cmd2 As OleDbCommand
             Dim dr2 As OleDbDataReader
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             conn2 = New OleDbConnection(strSql)
             strSql = "Select * From [Proj]"
             cmd2 = New OleDbCommand(strSql, conn2)
@@ -351,7 +350,7 @@ Module BRAVERIX_Verify
             ' arrays.
             conn2.Close()
 
-            If System.IO.File.Exists(App_Path & "\PROJECTINFO.M03") = False Then
+            If System.IO.File.Exists(App_Path & "/PROJECTINFO.M03") = False Then
                 ' End stops the process even inside the Try, so nothing after it runs and the old
                 ' data stays only in PROJINFO.MDB.
                 MessageBox.Show("Indiana Lease Project Master files are missing!", "Converting SYS Information ...", MessageBoxButtons.OK)
@@ -359,11 +358,11 @@ Module BRAVERIX_Verify
             End If
             ' Two-argument File.Copy needs PROJECTINFO.MDB to be absent, which Get_Sys_Info
             ' confirmed before calling this routine.
-            System.IO.File.Copy(App_Path & "\PROJECTINFO.M03", App_Path & "\PROJECTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/PROJECTINFO.M03", App_Path & "/PROJECTINFO.MDB")
 
             '--------------------
 
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
@@ -453,7 +452,7 @@ Module BRAVERIX_Verify
             Dim conn2 As OleDbConnection
             Dim cmd2 As OleDbCommand
             Dim dr2 As OleDbDataReader
-            Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             conn2 = New OleDbConnection(Sql)
             Sql = "Select * From [Proj]"
             Sql += "Where ID = ? "
@@ -801,7 +800,7 @@ Module BRAVERIX_Verify
     ''' </summary>
     Private Sub Get_Tnt_ID()
         'Get Current tenant information - If a New one than add new ID to record
-        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
         Dim conn2 = New OleDbConnection(Sql)
         Sql = "Select * From [Tnt_Info] "
         Sql += "Order by Tnt_ID DESC "
@@ -827,7 +826,7 @@ Module BRAVERIX_Verify
     ''' </summary>
     Private Sub Save_Edit_Tnt()
         'Updates existing information
-        Dim strSql As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+        Dim strSql As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
         Using conn As New OleDbConnection(strSql)
             Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
             da = New OleDbDataAdapter
@@ -912,67 +911,74 @@ Module BRAVERIX_Verify
             da.Update(myTable)
             conn.Close()
             'Save Tenanat Data File
-            T_Unit_No = Unit_No
             ' The snapshot copy happens only after Update succeeds. If Update throws, these lines
             ' are skipped and Save_Chk keeps its earlier value.
-            T_Unit_Add = Unit_Add
-            T_Entr_Dt = Entr_Dt
-            T_Eff_Dt = Eff_Dt
-            T_End_Dt = End_Dt
-            T_Renw_Dt = Renw_Dt
-            T_Tnt1 = Tnt1
-            T_Tnt2 = Tnt2
-            T_Tnt3 = Tnt3
-            T_Tnt4 = Tnt4
-            T_Tnt5 = Tnt5
-            T_Tnt6 = Tnt6
-            T_Tnt7 = Tnt7
-            T_Tnt8 = Tnt8
-            T_Tnt9 = Tnt9
-            T_Tnt10 = Tnt10
-            T_Tnt1A = Tnt1A
-            T_Tnt2A = Tnt2A
-            T_Tnt3A = Tnt3A
-            T_Tnt4A = Tnt4A
-            T_Tnt5A = Tnt5A
-            T_Tnt6A = Tnt6A
-            T_Tnt7A = Tnt7A
-            T_Tnt8A = Tnt8A
-            T_Tnt9A = Tnt9A
-            T_Tnt10A = Tnt10A
-            T_Tnt1_BD = Tnt1_BD
-            T_Tnt2_BD = Tnt2_BD
-            T_Tnt3_BD = Tnt3_BD
-            T_Tnt4_BD = Tnt4_BD
-            T_Tnt5_BD = Tnt5_BD
-            T_Tnt6_BD = Tnt6_BD
-            T_Tnt7_BD = Tnt7_BD
-            T_Tnt8_BD = Tnt8_BD
-            T_Tnt9_BD = Tnt9_BD
-            T_Tnt10_BD = Tnt10_BD
-            T_Tnt1_RHead = Tnt1_RHead
-            T_Tnt2_RHead = Tnt2_RHead
-            T_Tnt3_RHead = Tnt3_RHead
-            T_Tnt4_RHead = Tnt4_RHead
-            T_Tnt5_RHead = Tnt5_RHead
-            T_Tnt6_RHead = Tnt6_RHead
-            T_Tnt7_RHead = Tnt7_RHead
-            T_Tnt8_RHead = Tnt8_RHead
-            T_Tnt10_RHead = Tnt9_RHead
-            T_Tnt10_RHead = Tnt10_RHead
-            T_GMC = GMC
-            T_Tnt_Rnt = Tnt_Rnt
-            T_Utl_Ref = Utl_Ref
-            T_Sec_Dep = Sec_Dep
-            T_Pro_Rate = Pro_Rate
-            T_Bas = Bas
-            T_Mkt = Mkt
-            T_Utl = Utl
-            T_Rnt_Lev = Rnt_Lev
-            T_UP = UP
+            Copy_Tnt_Var()
             Save_Chk = 0 ' Zero means it has been saved. 1 means it needs to be saved. 
         End Using
 
+    End Sub
+    ''' <summary>
+    ''' Copies the live tenant fields into the T_ snapshot, so that Check_If_Saved sees no change
+    ''' until one of them is edited again.
+    ''' </summary>
+    Public Sub Copy_Tnt_Var()
+        T_Unit_No = Unit_No
+        T_Unit_Add = Unit_Add
+        T_Entr_Dt = Entr_Dt
+        T_Eff_Dt = Eff_Dt
+        T_End_Dt = End_Dt
+        T_Renw_Dt = Renw_Dt
+        T_Tnt1 = Tnt1
+        T_Tnt2 = Tnt2
+        T_Tnt3 = Tnt3
+        T_Tnt4 = Tnt4
+        T_Tnt5 = Tnt5
+        T_Tnt6 = Tnt6
+        T_Tnt7 = Tnt7
+        T_Tnt8 = Tnt8
+        T_Tnt9 = Tnt9
+        T_Tnt10 = Tnt10
+        T_Tnt1A = Tnt1A
+        T_Tnt2A = Tnt2A
+        T_Tnt3A = Tnt3A
+        T_Tnt4A = Tnt4A
+        T_Tnt5A = Tnt5A
+        T_Tnt6A = Tnt6A
+        T_Tnt7A = Tnt7A
+        T_Tnt8A = Tnt8A
+        T_Tnt9A = Tnt9A
+        T_Tnt10A = Tnt10A
+        T_Tnt1_BD = Tnt1_BD
+        T_Tnt2_BD = Tnt2_BD
+        T_Tnt3_BD = Tnt3_BD
+        T_Tnt4_BD = Tnt4_BD
+        T_Tnt5_BD = Tnt5_BD
+        T_Tnt6_BD = Tnt6_BD
+        T_Tnt7_BD = Tnt7_BD
+        T_Tnt8_BD = Tnt8_BD
+        T_Tnt9_BD = Tnt9_BD
+        T_Tnt10_BD = Tnt10_BD
+        T_Tnt1_RHead = Tnt1_RHead
+        T_Tnt2_RHead = Tnt2_RHead
+        T_Tnt3_RHead = Tnt3_RHead
+        T_Tnt4_RHead = Tnt4_RHead
+        T_Tnt5_RHead = Tnt5_RHead
+        T_Tnt6_RHead = Tnt6_RHead
+        T_Tnt7_RHead = Tnt7_RHead
+        T_Tnt8_RHead = Tnt8_RHead
+        T_Tnt9_RHead = Tnt9_RHead
+        T_Tnt10_RHead = Tnt10_RHead
+        T_GMC = GMC
+        T_Tnt_Rnt = Tnt_Rnt
+        T_Utl_Ref = Utl_Ref
+        T_Sec_Dep = Sec_Dep
+        T_Pro_Rate = Pro_Rate
+        T_Bas = Bas
+        T_Mkt = Mkt
+        T_Utl = Utl
+        T_Rnt_Lev = Rnt_Lev
+        T_UP = UP
     End Sub
     ''' <summary>
     ''' Inserts one new Tnt_Info row from the globals, using the Tnt_ID chosen by Get_Tnt_ID and the
@@ -983,7 +989,7 @@ Module BRAVERIX_Verify
     Private Sub Save_Add_Tnt()
         'Adds the new Tenant Information to the Database with all the selections from the form. 
         Try
-            Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using conn As New OleDbConnection(Sql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 da = New OleDbDataAdapter
@@ -1066,64 +1072,9 @@ Module BRAVERIX_Verify
                 da.Update(myTable)
                 conn.Close()
                 'Save Tenanat Data File
-                T_Unit_No = Unit_No
                 ' These lines run only when Update returned without an exception, so the snapshot
                 ' always matches what is stored.
-                T_Unit_Add = Unit_Add
-                T_Entr_Dt = Entr_Dt
-                T_Eff_Dt = Eff_Dt
-                T_End_Dt = End_Dt
-                T_Renw_Dt = Renw_Dt
-                T_Tnt1 = Tnt1
-                T_Tnt2 = Tnt2
-                T_Tnt3 = Tnt3
-                T_Tnt4 = Tnt4
-                T_Tnt5 = Tnt5
-                T_Tnt6 = Tnt6
-                T_Tnt7 = Tnt7
-                T_Tnt8 = Tnt8
-                T_Tnt9 = Tnt9
-                T_Tnt10 = Tnt10
-                T_Tnt1A = Tnt1A
-                T_Tnt2A = Tnt2A
-                T_Tnt3A = Tnt3A
-                T_Tnt4A = Tnt4A
-                T_Tnt5A = Tnt5A
-                T_Tnt6A = Tnt6A
-                T_Tnt7A = Tnt7A
-                T_Tnt8A = Tnt8A
-                T_Tnt9A = Tnt9A
-                T_Tnt10A = Tnt10A
-                T_Tnt1_BD = Tnt1_BD
-                T_Tnt2_BD = Tnt2_BD
-                T_Tnt3_BD = Tnt3_BD
-                T_Tnt4_BD = Tnt4_BD
-                T_Tnt5_BD = Tnt5_BD
-                T_Tnt6_BD = Tnt6_BD
-                T_Tnt7_BD = Tnt7_BD
-                T_Tnt8_BD = Tnt8_BD
-                T_Tnt9_BD = Tnt9_BD
-                T_Tnt10_BD = Tnt10_BD
-                T_Tnt1_RHead = Tnt1_RHead
-                T_Tnt2_RHead = Tnt2_RHead
-                T_Tnt3_RHead = Tnt3_RHead
-                T_Tnt4_RHead = Tnt4_RHead
-                T_Tnt5_RHead = Tnt5_RHead
-                T_Tnt6_RHead = Tnt6_RHead
-                T_Tnt7_RHead = Tnt7_RHead
-                T_Tnt8_RHead = Tnt8_RHead
-                T_Tnt10_RHead = Tnt9_RHead
-                T_Tnt10_RHead = Tnt10_RHead
-                T_GMC = GMC
-                T_Tnt_Rnt = Tnt_Rnt
-                T_Utl_Ref = Utl_Ref
-                T_Sec_Dep = Sec_Dep
-                T_Pro_Rate = Pro_Rate
-                T_Bas = Bas
-                T_Mkt = Mkt
-                T_Utl = Utl
-                T_Rnt_Lev = Rnt_Lev
-                T_UP = UP
+                Copy_Tnt_Var()
                 Save_Chk = 0 ' Zero means it has been saved. 1 means it needs to be saved. 
             End Using
 
@@ -1263,7 +1214,7 @@ Module BRAVERIX_Verify
         Dim strSql As String
         Cncl = 0 'used both as save check and as Update Check
         Try
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINSYS.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINSYS.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using conn As New OleDbConnection(strSql)
                 da = New OleDbDataAdapter
                 strSql = "Select * From SYS_Info"
@@ -1307,7 +1258,7 @@ Module BRAVERIX_Verify
         Dim conn2 As OleDbConnection
         Dim cmd2 As OleDbCommand
         Dim dr2 As OleDbDataReader
-        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
         conn2 = New OleDbConnection(Sql)
         Sql = "Select * From [Updt]"
         cmd2 = New OleDbCommand(Sql, conn2)
@@ -1339,7 +1290,7 @@ Module BRAVERIX_Verify
         Dim conn2 As OleDbConnection
         Dim cmd2 As OleDbCommand
         Dim dr2 As OleDbDataReader
-        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+        Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
         conn2 = New OleDbConnection(Sql)
         Sql = "Select * From [Updt]"
         cmd2 = New OleDbCommand(Sql, conn2)
@@ -1390,7 +1341,7 @@ Module BRAVERIX_Verify
             Dim dr2 As OleDbDataReader
             ' The source here is PROJINFO.MDB, not the PROJECTINFO.MDB whose version started this
             ' routine.
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             conn2 = New OleDbConnection(strSql)
             strSql = "Select * From [Proj]"
             cmd2 = New OleDbCommand(strSql, conn2)
@@ -1418,15 +1369,15 @@ Module BRAVERIX_Verify
             Loop
             conn2.Close()
 
-            If System.IO.File.Exists(App_Path & "\PROJECTINFO.M03") = False Then
+            If System.IO.File.Exists(App_Path & "/PROJECTINFO.M03") = False Then
                 MessageBox.Show("Indiana Lease Project Master files are missing!", "Converting SYS Information ...", MessageBoxButtons.OK)
                 End
             End If
-            System.IO.File.Copy(App_Path & "\PROJECTINFO.M03", App_Path & "\PROJECTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/PROJECTINFO.M03", App_Path & "/PROJECTINFO.MDB")
 
             '--------------------
 
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
@@ -1538,7 +1489,7 @@ Module BRAVERIX_Verify
             Dim dr2 As OleDbDataReader
             ' This reads the very file that is about to be replaced, so all of its rows must be in
             ' memory before the delete further down.
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             conn2 = New OleDbConnection(strSql)
             strSql = "Select * From [Proj]"
             cmd2 = New OleDbCommand(strSql, conn2)
@@ -1582,23 +1533,21 @@ Module BRAVERIX_Verify
             ' Jet connection keeps the database file in use.
             conn2.Close()
             '-------------
-            If System.IO.File.Exists(App_Path & "\PROJECTINFO.OLD") = True Then
+            If System.IO.File.Exists(App_Path & "/PROJECTINFO.OLD") = True Then
                 ' The backup runs in this order: remove any earlier .OLD, copy the live file to
                 ' .OLD, delete the live file, then copy the template in. The two-argument copies
-                ' need their targets absent, which the deletes ensure. DeletePermanently skips the
-                ' Recycle Bin, and OnlyErrorDialogs shows a dialog only if a delete fails. Once
-                ' the live file is deleted, the .OLD copy and the arrays are the only copies of
-                ' the data left.
-                My.Computer.FileSystem.DeleteFile(App_Path & "\PROJECTINFO.OLD", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                ' need their targets absent, which the deletes ensure. Once the live file is
+                ' deleted, the .OLD copy and the arrays are the only copies of the data left.
+                System.IO.File.Delete(App_Path & "/PROJECTINFO.OLD")
             End If
-            System.IO.File.Copy(App_Path & "\PROJECTINFO.MDB", App_Path & "\PROJECTINFO.OLD")
-            My.Computer.FileSystem.DeleteFile(App_Path & "\PROJECTINFO.MDB", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            System.IO.File.Copy(App_Path & "/PROJECTINFO.MDB", App_Path & "/PROJECTINFO.OLD")
+            System.IO.File.Delete(App_Path & "/PROJECTINFO.MDB")
             '-------------
-            System.IO.File.Copy(App_Path & "\PROJECTINFO.M03", App_Path & "\PROJECTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/PROJECTINFO.M03", App_Path & "/PROJECTINFO.MDB")
 
             '--------------------
 
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
@@ -1710,7 +1659,7 @@ Module BRAVERIX_Verify
             Dim conn2 As OleDbConnection
             Dim cmd2 As OleDbCommand
             Dim dr2 As OleDbDataReader
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             conn2 = New OleDbConnection(strSql)
             strSql = "Select * From [Proj]"
             cmd2 = New OleDbCommand(strSql, conn2)
@@ -1751,19 +1700,19 @@ Module BRAVERIX_Verify
             Loop
             conn2.Close()
             '-------------
-            If System.IO.File.Exists(App_Path & "\PROJECTINFO.OLD") = True Then
-                My.Computer.FileSystem.DeleteFile(App_Path & "\PROJECTINFO.OLD", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            If System.IO.File.Exists(App_Path & "/PROJECTINFO.OLD") = True Then
+                System.IO.File.Delete(App_Path & "/PROJECTINFO.OLD")
             End If
             ' Same backup order as in Conv_Proj_Info_2: the live file becomes .OLD before it is
             ' deleted and replaced by the template.
-            System.IO.File.Copy(App_Path & "\PROJECTINFO.MDB", App_Path & "\PROJECTINFO.OLD")
-            My.Computer.FileSystem.DeleteFile(App_Path & "\PROJECTINFO.MDB", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            System.IO.File.Copy(App_Path & "/PROJECTINFO.MDB", App_Path & "/PROJECTINFO.OLD")
+            System.IO.File.Delete(App_Path & "/PROJECTINFO.MDB")
             '-------------
-            System.IO.File.Copy(App_Path & "\PROJECTINFO.M03", App_Path & "\PROJECTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/PROJECTINFO.M03", App_Path & "/PROJECTINFO.MDB")
 
             '--------------------
 
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
@@ -1895,11 +1844,11 @@ Module BRAVERIX_Verify
         Dim Utl As Double() = New Double(20000) {}
         Dim Rnt_Lev As Integer() = New Integer(20000) {}
         Dim U_P As Integer() = New Integer(20000) {}
-        Dim Lease_Renewal As Double() = New Double(20000) {}
+        Dim Lease_Renewal As String() = New String(20000) {}
         Dim x As Integer = 0
         Try
             'Read the old Tenant Information
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\TntInfo.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/TntInfo.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Dim conn As OleDbConnection
             Dim cmd As OleDbCommand
             Dim dr As OleDbDataReader
@@ -1973,9 +1922,9 @@ Module BRAVERIX_Verify
             ' The tenant template is copied only after the old file's connection is closed. The
             ' caller runs this routine only when RRHAINTNTINFO.MDB is absent, which the
             ' two-argument copy requires.
-            System.IO.File.Copy(App_Path & "\RRHAINTNTINFO.M03", App_Path & "\RRHAINTNTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/RRHAINTNTINFO.M03", App_Path & "/RRHAINTNTINFO.MDB")
 
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
@@ -2137,7 +2086,7 @@ Module BRAVERIX_Verify
         Dim x As Integer = 0
         Try
             'Read the current Tenant Information
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Dim conn As OleDbConnection
             Dim cmd As OleDbCommand
             Dim dr As OleDbDataReader
@@ -2206,16 +2155,16 @@ Module BRAVERIX_Verify
             ' deleted.
             conn.Close()
             'Copy the Original over again. Rename Original. Make sure old is gone. Make it like a new file. 
-            If System.IO.File.Exists(App_Path & "\RRHAINTNTINFO.OLD") = True Then
-                My.Computer.FileSystem.DeleteFile(App_Path & "\RRHAINTNTINFO.OLD", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            If System.IO.File.Exists(App_Path & "/RRHAINTNTINFO.OLD") = True Then
+                System.IO.File.Delete(App_Path & "/RRHAINTNTINFO.OLD")
             End If
             ' Same backup order as the project upgrade: any earlier .OLD is removed, the live file
             ' is copied to .OLD, the live file is deleted, and the template is copied in.
-            System.IO.File.Copy(App_Path & "\RRHAINTNTINFO.MDB", App_Path & "\RRHAINTNTINFO.OLD")
-            My.Computer.FileSystem.DeleteFile(App_Path & "\RRHAINTNTINFO.MDB", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
-            System.IO.File.Copy(App_Path & "\RRHAINTNTINFO.M03", App_Path & "\RRHAINTNTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/RRHAINTNTINFO.MDB", App_Path & "/RRHAINTNTINFO.OLD")
+            System.IO.File.Delete(App_Path & "/RRHAINTNTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/RRHAINTNTINFO.M03", App_Path & "/RRHAINTNTINFO.MDB")
 
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
@@ -2380,7 +2329,7 @@ Module BRAVERIX_Verify
         Dim x As Integer = 0
         Try
             'Read the current Tenant Information
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Dim conn As OleDbConnection
             Dim cmd As OleDbCommand
             Dim dr As OleDbDataReader
@@ -2456,16 +2405,16 @@ Module BRAVERIX_Verify
             Loop
             conn.Close()
             'Copy the Original over again. Rename Original. Make sure old is gone. Make it like a new file. 
-            If System.IO.File.Exists(App_Path & "\RRHAINTNTINFO.OLD") = True Then
-                My.Computer.FileSystem.DeleteFile(App_Path & "\RRHAINTNTINFO.OLD", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            If System.IO.File.Exists(App_Path & "/RRHAINTNTINFO.OLD") = True Then
+                System.IO.File.Delete(App_Path & "/RRHAINTNTINFO.OLD")
             End If
             ' The live file becomes .OLD before it is deleted, so the data survives on disk if the
             ' template copy or any insert fails.
-            System.IO.File.Copy(App_Path & "\RRHAINTNTINFO.MDB", App_Path & "\RRHAINTNTINFO.OLD")
-            My.Computer.FileSystem.DeleteFile(App_Path & "\RRHAINTNTINFO.MDB", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
-            System.IO.File.Copy(App_Path & "\RRHAINTNTINFO.M03", App_Path & "\RRHAINTNTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/RRHAINTNTINFO.MDB", App_Path & "/RRHAINTNTINFO.OLD")
+            System.IO.File.Delete(App_Path & "/RRHAINTNTINFO.MDB")
+            System.IO.File.Copy(App_Path & "/RRHAINTNTINFO.M03", App_Path & "/RRHAINTNTINFO.MDB")
 
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "\RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/RRHAINTNTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
@@ -2656,7 +2605,7 @@ Module BRAVERIX_Verify
             Save_Chk = 1
         ElseIf T_Tnt8_RHead.Trim <> Tnt8_RHead.Trim Then
             Save_Chk = 1
-        ElseIf T_Tnt10_RHead.Trim <> Tnt9_RHead.Trim Then '0.8
+        ElseIf T_Tnt9_RHead.Trim <> Tnt9_RHead.Trim Then '0.8
             Save_Chk = 1
         ElseIf T_Tnt10_RHead.Trim <> Tnt10_RHead.Trim Then
             Save_Chk = 1
