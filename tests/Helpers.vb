@@ -43,6 +43,7 @@ Public Module Helpers
                                    For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If Seen.Contains(F) OrElse Not F.Visible OrElse Not F.Modal Then Continue For
                                        Seen.Add(F)
+                                       AddHandler F.VisibleChanged, Sub() If Not F.Visible Then Seen.Remove(F)
                                        If F.GetType().Name = "MessageBoxForm" Then
                                            Messages.Add(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
                                            All(F).OfType(Of Button).First(Function(B) B.Text.Replace("&", "") = Answer).PerformClick()
