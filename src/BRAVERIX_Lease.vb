@@ -37,7 +37,7 @@ Partial Public Class BRAVERIX_Lease
         Dim AP As String
 
         AP = Replace(App_Path.Trim, " ", "%20")
-        Process.Start(App_Path & "/HM2GO.EXE", " /P:8810 /T:0 /PRJ:" & AP & "\help\index.html")
+        Process.Start(App_Path & "/HM2GO.EXE", " /P:8810 /T:0 /PRJ:" & AP & "/help/index.html")
 
     End Sub
 

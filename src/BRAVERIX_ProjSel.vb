@@ -214,7 +214,7 @@ Public Class BRAVERIX_ProjSel
         ' Spaces are encoded as %20 only in the help project path, while the executable path keeps
         ' its raw form.
         AP = Replace(App_Path.Trim, " ", "%20")
-        Process.Start(App_Path & "/HM2GO.EXE", " /P:8810 /T:0 /PRJ:" & AP & "\help\index.html?help_project_selection.htm")
+        Process.Start(App_Path & "/HM2GO.EXE", " /P:8810 /T:0 /PRJ:" & AP & "/help/index.html?help_project_selection.htm")
 
     End Sub
 

@@ -48,7 +48,8 @@ Public Module Helpers
                                            Messages.Add(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
                                            All(F).OfType(Of Button).First(Function(B) B.Text.Replace("&", "") = Answer).PerformClick()
                                        ElseIf Dialogs.Count > 0 Then
-                                           Dialogs.Dequeue()(F)
+                                           Dim Handler As Action(Of Form) = Dialogs.Dequeue()
+                                           F.BeginInvoke(Sub() Handler(F))
                                        Else
                                            Messages.Add("unexpected " & F.Name)
                                            F.Close()
@@ -68,9 +69,13 @@ Public Module Helpers
         Return C.Controls.Cast(Of Control).SelectMany(Function(X) {X}.Concat(All(X)))
     End Function
 
-    ''' <summary>Raises a key press on a box as the keyboard does.</summary>
+    ''' <summary>Raises a control's event as the keyboard or mouse does, such as OnDoubleClick.</summary>
+    Public Sub Raise(ByVal C As Control, ByVal OnEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(OnEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {e})
+    End Sub
+
     Public Sub Press(ByVal C As Control, ByVal Key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {New KeyEventArgs(Key)})
+        Raise(C, "OnKeyDown", New KeyEventArgs(Key))
     End Sub
 
     ''' <summary>Types Text into a box as the user does: enter it, type, and leave it with Enter.</summary>
