@@ -91,6 +91,15 @@ Partial Public Class BRAVERIX_Lease
 
     End Sub
 
+    ''' <summary>
+    ''' Closing the window validates the box being edited, as Windows does, by taking the focus
+    ''' from it; Mono's close would validate every box, dates shown with slashes among them.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Cmd_Proj.Focus()
+        Return True
+    End Function
+
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
 
         MsgBox(My.Application.Info.ProductName & " - Version " & My.Application.Info.Version.ToString, MsgBoxStyle.Information, " About ...")

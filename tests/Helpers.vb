@@ -46,7 +46,8 @@ Public Module Helpers
                                        AddHandler F.VisibleChanged, Sub() If Not F.Visible Then Seen.Remove(F)
                                        If F.GetType().Name = "MessageBoxForm" Then
                                            Messages.Add(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                           All(F).OfType(Of Button).First(Function(B) B.Text.Replace("&", "") = Answer).PerformClick()
+                                           Dim Buttons As List(Of Button) = All(F).OfType(Of Button).ToList()
+                                           Call If(Buttons.Find(Function(B) B.Text.Replace("&", "") = Answer), Buttons(0)).PerformClick()
                                        ElseIf Dialogs.Count > 0 Then
                                            Dim Handler As Action(Of Form) = Dialogs.Dequeue()
                                            F.BeginInvoke(Sub() Handler(F))
@@ -76,6 +77,12 @@ Public Module Helpers
 
     Public Sub Press(ByVal C As Control, ByVal Key As Keys)
         Raise(C, "OnKeyDown", New KeyEventArgs(Key))
+    End Sub
+
+    ''' <summary>Clicks a button as the mouse does, which takes the focus from the box.</summary>
+    Public Sub Click(ByVal B As Button)
+        B.Focus()
+        B.PerformClick()
     End Sub
 
     ''' <summary>Types Text into a box as the user does: enter it, type, and leave it with Enter.</summary>
@@ -120,6 +127,7 @@ Public Module Helpers
             File.Copy(Path.Combine(Bin, "masters", "RRHAINSYS.M03"), Path.Combine(Bin, "RRHAINSYS.M03"), True)
             F.Show()
         End If
+        F.Cmd_Clear.Focus()
         ReadyApp()
         Clr_Proj_Var()
         Clr_Tnt_Var()

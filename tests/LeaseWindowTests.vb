@@ -58,11 +58,12 @@ Public Class LeaseWindowTests
                 Type(F.Tx41, "Di Lee")
                 F.Tx42.Focus()
                 Press(F.Tx42, Keys.Enter)
+                Type(F.Tx42, "06062016")
             End Sub)
         Assert.Equal({"Member #9 - Name must be filled In!", "Member #9 - Birth Date is not a valid date!", "Member #9 - Birth Date is not a valid date!",
                       "Member #9 - Birth Date must be filled In!", "Member #10 - Birth Date must be filled In!"}, Messages)
         Assert.Equal({"", "", "12/25/2001"}, Shown)
-        Assert.Equal({"07041980", "12252001", ""}, {Tnt8_BD, Tnt9_BD, Tnt10_BD})
+        Assert.Equal({"07041980", "12252001", "06062016"}, {Tnt8_BD, Tnt9_BD, Tnt10_BD})
     End Sub
 
     <Fact>
@@ -87,9 +88,9 @@ Public Class LeaseWindowTests
         Dim Focus As New List(Of Boolean)
         Run(Sub()
                 Dim F As BRAVERIX_Lease = Lease()
-                F.Cmd_Tnt2.PerformClick()
+                Click(F.Cmd_Tnt2)
                 Focus.Add(F.Tx9.Focused)
-                F.Cmd_Tnt9.PerformClick()
+                Click(F.Cmd_Tnt9)
                 Focus.Add(F.Tx40.Focused)
                 Assert.Equal({"SPOUSE", ""}, {F.Tx8.Text, F.Tx40.Text})
             End Sub, Sub(D)
