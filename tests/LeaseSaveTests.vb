@@ -5,7 +5,7 @@
 Public Class LeaseSaveTests
 
     ' A lease as the user types it: members 1 and 3, member 2 left blank.
-    Private Shared Sub TypeLease(ByVal F As BRAVERIX_Lease, ByVal Unit As String)
+    Friend Shared Sub TypeLease(ByVal F As BRAVERIX_Lease, ByVal Unit As String)
         Type(F.Tx1, Unit)
         Type(F.Tx2, "4 Oak Ct")
         Type(F.Tx3, "Ann Lee")
