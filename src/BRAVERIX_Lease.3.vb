@@ -134,10 +134,10 @@ Partial Public Class BRAVERIX_Lease
 
     Private Sub Tx30_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx30.Enter
         Tx30.ForeColor = Color.Blue
-        ' Val reads the leading number from the text, and Format re-renders it without group
-        ' separators: '850.5' becomes '850.00', and an empty box becomes '0.00' because the final
-        ' 0 digit always prints.
-        Tx30.Text = Format(Val(Tx30.Text), "######0.00")
+        ' The group separators are dropped, since Val stops at a comma, and Format re-renders the
+        ' number without them: '1,250.50' becomes '1250.50', and an empty box becomes '0.00'
+        ' because the final 0 digit always prints.
+        Tx30.Text = Format(Val(Replace(Tx30.Text, ",", "")), "######0.00")
         ' Ten characters holds seven integer digits, the point and two decimals, which matches the
         ' format string. Validating raises the limit to 12 for the comma-grouped display.
         Tx30.MaxLength = 10
@@ -147,7 +147,7 @@ Partial Public Class BRAVERIX_Lease
 
     Private Sub Tx31_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx31.Enter
         Tx31.ForeColor = Color.Blue
-        Tx31.Text = Format(Val(Tx31.Text), "######0.00")
+        Tx31.Text = Format(Val(Replace(Tx31.Text, ",", "")), "######0.00")
         Tx31.MaxLength = 10
         Tx31.SelectionStart = 0
         Tx31.SelectionLength = Len(Tx31.Text)
@@ -155,7 +155,7 @@ Partial Public Class BRAVERIX_Lease
 
     Private Sub Tx32_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx32.Enter
         Tx32.ForeColor = Color.Blue
-        Tx32.Text = Format(Val(Tx32.Text), "######0.00")
+        Tx32.Text = Format(Val(Replace(Tx32.Text, ",", "")), "######0.00")
         Tx32.MaxLength = 10
         Tx32.SelectionStart = 0
         Tx32.SelectionLength = Len(Tx32.Text)
@@ -163,7 +163,7 @@ Partial Public Class BRAVERIX_Lease
 
     Private Sub Tx33_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx33.Enter
         Tx33.ForeColor = Color.Blue
-        Tx33.Text = Format(Val(Tx33.Text), "######0.00")
+        Tx33.Text = Format(Val(Replace(Tx33.Text, ",", "")), "######0.00")
         Tx33.MaxLength = 10
         Tx33.SelectionStart = 0
         Tx33.SelectionLength = Len(Tx33.Text)
@@ -172,7 +172,7 @@ Partial Public Class BRAVERIX_Lease
     Private Sub Tx34_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx34.Enter
         Tx34.ForeColor = Color.Blue
         ' The last amount box gets the same plain-number treatment on Enter as Tx30 to Tx33.
-        Tx34.Text = Format(Val(Tx34.Text), "######0.00")
+        Tx34.Text = Format(Val(Replace(Tx34.Text, ",", "")), "######0.00")
         Tx34.MaxLength = 10
         Tx34.SelectionStart = 0
         Tx34.SelectionLength = Len(Tx34.Text)

@@ -74,7 +74,7 @@ Partial Public Class BRAVERIX_Lease
         Tx35.ForeColor = Color.Blue
         ' The "######0.00" pattern has no grouping, so a stored 250 is shown as 250.00 for
         ' editing.
-        Tx35.Text = Format(Val(Tx35.Text), "######0.00")
+        Tx35.Text = Format(Val(Replace(Tx35.Text, ",", "")), "######0.00")
         ' While editing, typing is limited to 10 characters, which is enough for seven whole
         ' digits, the point and two decimals.
         Tx35.MaxLength = 10
@@ -146,7 +146,7 @@ Partial Public Class BRAVERIX_Lease
     Private Sub Tx36_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx36.Enter
 
         Tx36.ForeColor = Color.Blue
-        Tx36.Text = Format(Val(Tx36.Text), "######0.00")
+        Tx36.Text = Format(Val(Replace(Tx36.Text, ",", "")), "######0.00")
         Tx36.MaxLength = 10
 
         Tx36.SelectionStart = 0
@@ -212,7 +212,7 @@ Partial Public Class BRAVERIX_Lease
     Private Sub Tx37_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tx37.Enter
 
         Tx37.ForeColor = Color.Blue
-        Tx37.Text = Format(Val(Tx37.Text), "######0.00")
+        Tx37.Text = Format(Val(Replace(Tx37.Text, ",", "")), "######0.00")
         Tx37.MaxLength = 10
 
         Tx37.SelectionStart = 0

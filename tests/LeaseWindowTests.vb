@@ -67,12 +67,16 @@ Public Class LeaseWindowTests
     End Sub
 
     <Fact>
-    Public Sub Amounts_are_shown_grouped_a_blank_is_0_and_text_is_refused()
+    Public Sub Amounts_are_shown_grouped_edited_plain_a_blank_is_0_and_text_is_refused()
         Dim Shown As New List(Of String)
         Run(Sub()
                 Dim F As BRAVERIX_Lease = Lease()
                 Type(F.Tx31, "1250.5")
                 Shown.Add(F.Tx31.Text)
+                F.Tx31.Focus()
+                Shown.Add(F.Tx31.Text)
+                Press(F.Tx31, Keys.Down)
+                Shown.Add(Mkt)
                 Type(F.Tx31, "abc")
                 Shown.Add(F.Tx31.Text)
                 Shown.Add(Mkt)
@@ -80,7 +84,7 @@ Public Class LeaseWindowTests
                 Shown.Add(F.Tx32.Text)
             End Sub)
         Assert.Equal({"Note Rate Rent must be numeric!"}, Messages)
-        Assert.Equal({"1,250.50", "0.00", "1250.5", "0.00"}, Shown)
+        Assert.Equal({"1,250.50", "1250.50", "1250.5", "0.00", "1250.5", "0.00"}, Shown)
     End Sub
 
     <Fact>
