@@ -911,8 +911,8 @@ Module BRAVERIX_Verify
             da.Update(myTable)
             conn.Close()
             'Save Tenanat Data File
-            ' The snapshot copy happens only after Update succeeds. If Update throws, these lines
-            ' are skipped and Save_Chk keeps its earlier value.
+            ' The snapshot copy happens only after Update succeeds. If Update throws, the copy is
+            ' skipped and Save_Chk keeps its earlier value.
             Copy_Tnt_Var()
             Save_Chk = 0 ' Zero means it has been saved. 1 means it needs to be saved. 
         End Using
@@ -1072,7 +1072,7 @@ Module BRAVERIX_Verify
                 da.Update(myTable)
                 conn.Close()
                 'Save Tenanat Data File
-                ' These lines run only when Update returned without an exception, so the snapshot
+                ' This copy runs only when Update returned without an exception, so the snapshot
                 ' always matches what is stored.
                 Copy_Tnt_Var()
                 Save_Chk = 0 ' Zero means it has been saved. 1 means it needs to be saved. 
