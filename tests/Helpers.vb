@@ -124,7 +124,6 @@ Public Module Helpers
             For Each M As String In {"RRHAINSYS.M03", "PROJECTINFO.MDB", "RRHAINTNTINFO.M03"}
                 If Not File.Exists(Path.Combine(Bin, M.Replace(".M03", ".MDB"))) Then File.Copy(Path.Combine(Bin, "masters", M), Path.Combine(Bin, M.Replace(".M03", ".MDB")))
             Next
-            File.Copy(Path.Combine(Bin, "masters", "RRHAINSYS.M03"), Path.Combine(Bin, "RRHAINSYS.M03"), True)
             F.Show()
         End If
         F.Cmd_Clear.Focus()
