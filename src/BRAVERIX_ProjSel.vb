@@ -92,41 +92,45 @@ Public Class BRAVERIX_ProjSel
         ' matching.
         TDBCommand.Parameters.AddWithValue("@ID", Proj_ID)
 
-        TDBConnection.Open()
-        TDBReader = TDBCommand.ExecuteReader(CommandBehavior.CloseConnection)
+        Try
+            TDBConnection.Open()
+            TDBReader = TDBCommand.ExecuteReader(CommandBehavior.CloseConnection)
 
-        If TDBReader.Read() Then
-            Proj_Name = TDBReader("P_Nm").ToString()
-            P_Add = TDBReader("P_Addr").ToString()
-            P_CSZ = TDBReader("P_CSZ").ToString()
-            Own_Name = TDBReader("O_Nm").ToString()
-            Own_Rep = TDBReader("O_Rep").ToString()
-            Own_Phone = TDBReader("O_Phone").ToString()
-            Rnt_Pay = CStr(TDBReader("Rnt_Pay"))
-            Pay_Dt = TDBReader("Pay_Dt").ToString()
-            ' The CDbl, CInt and CStr conversions raise an exception on a null column, and nothing
-            ' in this method catches it.
-            U_Ele = CDbl(TDBReader("Ele"))
-            U_Gas = CDbl(TDBReader("Gas"))
-            U_Wat = CDbl(TDBReader("Wat"))
-            U_Oth = CDbl(TDBReader("Oth"))
-            U_OthDesc = CStr(TDBReader("Oth_Desc"))
-            U_Trsh = CDbl(TDBReader("Trash"))
-            U_Ext = CDbl(TDBReader("Exterm"))
-            FHA = CStr(TDBReader("FHA"))
-            Ex_Sex = CDbl(TDBReader("Ex_Sex"))
-            Oth_Sex = CStr(TDBReader("Oth_Sex"))
-            Late_Fee = CDbl(TDBReader("Late_Fee"))
-            Acc_Int = CDbl(TDBReader("Acc_Int"))
-            NSF = CDbl(TDBReader("NSF"))
-            NSF_No = CInt(TDBReader("NSF_No"))
-            Recert_Inc = CInt(TDBReader("Recert_Inc"))
-            Recert_Not = CInt(TDBReader("Recert_Not"))
-            Recert_Comply = CInt(TDBReader("Recert_Comply"))
-            Day_Vac = CInt(TDBReader("Day_Vac"))
-            Term_Reason = CStr(TDBReader("Term_Reason"))
-            Flood_Plain = CInt(TDBReader("Flood_Plain"))
-        End If
+            If TDBReader.Read() Then
+                Proj_Name = TDBReader("P_Nm").ToString()
+                P_Add = TDBReader("P_Addr").ToString()
+                P_CSZ = TDBReader("P_CSZ").ToString()
+                Own_Name = TDBReader("O_Nm").ToString()
+                Own_Rep = TDBReader("O_Rep").ToString()
+                Own_Phone = TDBReader("O_Phone").ToString()
+                Rnt_Pay = CStr(TDBReader("Rnt_Pay"))
+                Pay_Dt = TDBReader("Pay_Dt").ToString()
+                ' The CDbl, CInt and CStr conversions raise an exception on a null column; the
+                ' message is shown and the connection is still closed below.
+                U_Ele = CDbl(TDBReader("Ele"))
+                U_Gas = CDbl(TDBReader("Gas"))
+                U_Wat = CDbl(TDBReader("Wat"))
+                U_Oth = CDbl(TDBReader("Oth"))
+                U_OthDesc = CStr(TDBReader("Oth_Desc"))
+                U_Trsh = CDbl(TDBReader("Trash"))
+                U_Ext = CDbl(TDBReader("Exterm"))
+                FHA = CStr(TDBReader("FHA"))
+                Ex_Sex = CDbl(TDBReader("Ex_Sex"))
+                Oth_Sex = CStr(TDBReader("Oth_Sex"))
+                Late_Fee = CDbl(TDBReader("Late_Fee"))
+                Acc_Int = CDbl(TDBReader("Acc_Int"))
+                NSF = CDbl(TDBReader("NSF"))
+                NSF_No = CInt(TDBReader("NSF_No"))
+                Recert_Inc = CInt(TDBReader("Recert_Inc"))
+                Recert_Not = CInt(TDBReader("Recert_Not"))
+                Recert_Comply = CInt(TDBReader("Recert_Comply"))
+                Day_Vac = CInt(TDBReader("Day_Vac"))
+                Term_Reason = CStr(TDBReader("Term_Reason"))
+                Flood_Plain = CInt(TDBReader("Flood_Plain"))
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
         ' ** Close the Connection
         TDBConnection.Close()
@@ -149,10 +153,10 @@ Public Class BRAVERIX_ProjSel
 
             ' Reads the ID back out of the fixed-width row text built in Set_Screen, and Trim
             ' drops the padding spaces.
-            ID = CDbl(Trim(Mid(ListBox1.Text, 98, 20)))
-            ' Choosing a different project resets Tnt_ID to 0, while picking the same project
-            ' again keeps the current tenant.
-            If ID <> Proj_ID Then
+            ID = CDbl(Trim(Mid(ListBox1.Text, 99, 20)))
+            ' Choosing a project other than the one the lease had when this form opened resets
+            ' Tnt_ID to 0, while picking the same project again keeps the current tenant.
+            If ID <> Old_ID Then
                 Tnt_ID = 0
             End If
             Proj_ID = ID
@@ -193,7 +197,7 @@ Public Class BRAVERIX_ProjSel
         If ListBox1.SelectedItems.Count > 0 Then
 
             ' Changes Proj_ID without resetting Tnt_ID, unlike OK and double-click.
-            Proj_ID = CDbl(Trim(Mid(ListBox1.Text, 98, 20)))
+            Proj_ID = CDbl(Trim(Mid(ListBox1.Text, 99, 20)))
 
             Load_Info()
 
@@ -231,9 +235,9 @@ Public Class BRAVERIX_ProjSel
 
         ' Follows the same steps as the OK button, including the Tnt_ID reset when the project
         ' changes.
-        ID = CDbl(Trim(Mid(ListBox1.Text, 98, 20)))
+        ID = CDbl(Trim(Mid(ListBox1.Text, 99, 20)))
 
-        If ID <> Proj_ID Then
+        If ID <> Old_ID Then
             Tnt_ID = 0
         End If
 

@@ -15,7 +15,7 @@ Public Class ProjectTests
         Proj_ID = 0
         Run(Sub()
                 Dim F As BRAVERIX_Lease = Lease()
-                Exec("PROJECTINFO.MDB", "Update Proj Set P_Nm = 'Oak Court', Ele = 45, Late_Fee = 5 Where ID = 3")
+                Exec("PROJECTINFO.MDB", "Update Proj Set P_Nm = 'Oak Court', P_CSZ = 'North Manchester Township, Wabash, IN 46962-02', Ele = 45, Late_Fee = 5 Where ID = 3")
                 Tnt_ID = 9
                 Click(F.Cmd_Proj)
                 Ids.AddRange({Proj_ID, Tnt_ID})
@@ -26,6 +26,9 @@ Public Class ProjectTests
                 Click(F.Cmd_Proj)
                 Ids.Add(Proj_ID)
                 Assert.Equal("Oak Court", F.Lbl_Proj.Text)
+                Assert.Equal({45.0, 5.0}, {U_Ele, Late_Fee})
+                Click(F.Cmd_Proj)
+                Ids.AddRange({Proj_ID, Tnt_ID})
             End Sub, Sub(D)
                          Pick(D, 3)
                          CType(D, BRAVERIX_ProjSel).Cmd_OK.PerformClick()
@@ -39,10 +42,34 @@ Public Class ProjectTests
                      End Sub, Sub(D)
                                   Pick(D, 7)
                                   CType(D, BRAVERIX_ProjSel).Cmd_Cancel.PerformClick()
-                              End Sub)
+                              End Sub,
+                     Sub(D)
+                         Pick(D, 7)
+                         CType(D, BRAVERIX_ProjSel).Cmd_Edit.PerformClick()
+                         CType(D, BRAVERIX_ProjSel).Cmd_OK.PerformClick()
+                     End Sub, Sub(D) CType(D, BRAVERIX_ProjInfo).Cmd_Cancel.PerformClick())
         Assert.Equal({"Project has not been selected!"}, Messages)
-        Assert.Equal({3.0, 0, 3, 9, 3}, Ids)
-        Assert.Equal({45.0, 5.0}, {U_Ele, Late_Fee})
+        Assert.Equal({3.0, 0, 3, 9, 3, 7, 0}, Ids)
+    End Sub
+
+    ' A project file that holds a blank column as Null, as Jet does.
+    <Fact>
+    Public Sub A_project_with_a_Null_column_is_chosen_with_the_error_shown()
+        Run(Sub()
+                Dim F As BRAVERIX_Lease = Lease()
+                Exec("PROJECTINFO.MDB", "Create Table P As Select * From Proj; Drop Table Proj; Alter Table P Rename To Proj; Update Proj Set P_Nm = 'Oak Court', Oth_Desc = Null Where ID = 3")
+                Click(F.Cmd_Proj)
+                Assert.Equal("Oak Court", F.Lbl_Proj.Text)
+            End Sub, Sub(D)
+                         Pick(D, 3)
+                         Try
+                             CType(D, BRAVERIX_ProjSel).Cmd_OK.PerformClick()
+                         Finally
+                             D.Close()
+                         End Try
+                     End Sub)
+        Assert.Contains("DBNull", Messages.Single())
+        Assert.Equal(3.0, Proj_ID)
     End Sub
 
     <Fact>
