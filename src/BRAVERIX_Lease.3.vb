@@ -361,7 +361,7 @@ Partial Public Class BRAVERIX_Lease
             Tx22.MaxLength = 10
             Tx22.ForeColor = Color.Black
             MsgBox("Member #7 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
-            Tx3.Focus()
+            Tx21.Focus()
         ElseIf Tx22.Text.Trim = "" And Tnt7.Trim = "" Then
             Tx22.Text = ""
             Tx22.MaxLength = 10
@@ -417,8 +417,8 @@ Partial Public Class BRAVERIX_Lease
             Tx25.MaxLength = 10
             Tx25.ForeColor = Color.Black
             MsgBox("Member #8 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
-            ' As for Member #7, a date without a name sends focus to Tx3.
-            Tx3.Focus()
+            ' As for Member #7, a date without a name sends focus back to the name box.
+            Tx24.Focus()
         ElseIf Tx25.Text.Trim = "" And Tnt8.Trim = "" Then
             Tx25.Text = ""
             Tx25.MaxLength = 10
@@ -458,10 +458,10 @@ Partial Public Class BRAVERIX_Lease
             Entr_Dt = ""
             Tx27.ForeColor = Color.Black
         Else
-            ' Only IsDate decides validity here; there is no separate eight-character test. The
-            ' text must still split into MM, DD and YYYY at the fixed positions 1, 3 and 5.
+            ' The date must be eight characters that split into MM, DD and YYYY at the fixed
+            ' positions 1, 3 and 5, and that IsDate accepts.
             Dates = Mid(Tx27.Text, 5, 4) & "," & Mid(Tx27.Text, 1, 2) & "," & Mid(Tx27.Text, 3, 2)
-            If IsDate(Dates) = True Then
+            If Len(Trim(Tx27.Text)) = 8 And IsDate(Dates) = True Then
                 Entr_Dt = Tx27.Text.Trim
                 Tx27.MaxLength = 10
                 Tx27.Text = Mid(Tx27.Text, 1, 2) & "/" & Mid(Tx27.Text, 3, 2) & "/" & Mid(Tx27.Text, 5, 4)
@@ -483,7 +483,7 @@ Partial Public Class BRAVERIX_Lease
             Tx28.ForeColor = Color.Black
         Else
             Dates = Mid(Tx28.Text, 5, 4) & "," & Mid(Tx28.Text, 1, 2) & "," & Mid(Tx28.Text, 3, 2)
-            If IsDate(Dates) = True Then
+            If Len(Trim(Tx28.Text)) = 8 And IsDate(Dates) = True Then
                 Eff_Dt = Tx28.Text.Trim
                 Tx28.MaxLength = 10
                 Tx28.Text = Mid(Tx28.Text, 1, 2) & "/" & Mid(Tx28.Text, 3, 2) & "/" & Mid(Tx28.Text, 5, 4)
@@ -514,7 +514,7 @@ Partial Public Class BRAVERIX_Lease
             Tx29.ForeColor = Color.Black
         Else
             Dates = Mid(Tx29.Text, 5, 4) & "," & Mid(Tx29.Text, 1, 2) & "," & Mid(Tx29.Text, 3, 2)
-            If IsDate(Dates) = True Then
+            If Len(Trim(Tx29.Text)) = 8 And IsDate(Dates) = True Then
                 End_Dt = Tx29.Text.Trim
                 Tx29.MaxLength = 10
                 Tx29.Text = Mid(Tx29.Text, 1, 2) & "/" & Mid(Tx29.Text, 3, 2) & "/" & Mid(Tx29.Text, 5, 4)
@@ -534,10 +534,10 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx30.Text) Then
             ' Bas receives the plain number before the box is reformatted: '1250.5' stores 1250.5
             ' and displays '1,250.50'.
-            Bas = Val(Tx30.Text)
+            Bas = Val(Replace(Tx30.Text, ",", ""))
             ' Twelve characters leaves room for the group separators that the display format adds.
             Tx30.MaxLength = 12
-            Tx30.Text = Format(Val(Tx30.Text), "#,###,##0.00")
+            Tx30.Text = Format(Val(Replace(Tx30.Text, ",", "")), "#,###,##0.00")
             Tx30.ForeColor = Color.Black
         Else
             ' On non-numeric input, Bas keeps the value it held before, while the box is reset to
@@ -553,9 +553,9 @@ Partial Public Class BRAVERIX_Lease
         ' in Mkt.
         If Tx31.Text = "" Then Tx31.Text = "0"
         If IsNumeric(Tx31.Text) Then
-            Mkt = Val(Tx31.Text)
+            Mkt = Val(Replace(Tx31.Text, ",", ""))
             Tx31.MaxLength = 12
-            Tx31.Text = Format(Val(Tx31.Text), "#,###,##0.00")
+            Tx31.Text = Format(Val(Replace(Tx31.Text, ",", "")), "#,###,##0.00")
             Tx31.ForeColor = Color.Black
         Else
             MsgBox("Note Rate Rent must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -568,9 +568,9 @@ Partial Public Class BRAVERIX_Lease
         ' Follows the same rules, storing the amount in Utl.
         If Tx32.Text = "" Then Tx32.Text = "0"
         If IsNumeric(Tx32.Text) Then
-            Utl = Val(Tx32.Text)
+            Utl = Val(Replace(Tx32.Text, ",", ""))
             Tx32.MaxLength = 12
-            Tx32.Text = Format(Val(Tx32.Text), "#,###,##0.00")
+            Tx32.Text = Format(Val(Replace(Tx32.Text, ",", "")), "#,###,##0.00")
             Tx32.ForeColor = Color.Black
         Else
             MsgBox("Utility Allowance must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -584,9 +584,9 @@ Partial Public Class BRAVERIX_Lease
         ' value.
         If Tx33.Text = "" Then Tx33.Text = "0"
         If IsNumeric(Tx33.Text) Then
-            GMC = Val(Tx33.Text)
+            GMC = Val(Replace(Tx33.Text, ",", ""))
             Tx33.MaxLength = 12
-            Tx33.Text = Format(Val(Tx33.Text), "#,###,##0.00")
+            Tx33.Text = Format(Val(Replace(Tx33.Text, ",", "")), "#,###,##0.00")
             Tx33.ForeColor = Color.Black
         Else
             MsgBox("Gross Tenant Contribution must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")

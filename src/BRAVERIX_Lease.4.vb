@@ -37,13 +37,13 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx34.Text) Then
             ' The number is taken before the text is reformatted, so Tnt_Rnt holds the plain value
             ' and not the display string.
-            Tnt_Rnt = Val(Tx34.Text)
+            Tnt_Rnt = Val(Replace(Tx34.Text, ",", ""))
             ' The length limit is raised from the 10 used while typing to 12, because grouping
             ' commas make the text longer. For example, 9999999.99 is 10 characters, but
             ' 9,999,999.99 is 12.
             Tx34.MaxLength = 12
             ' For example, 1234.5 is shown as 1,234.50 and a blank box as 0.00.
-            Tx34.Text = Format(Val(Tx34.Text), "#,###,##0.00")
+            Tx34.Text = Format(Val(Replace(Tx34.Text, ",", "")), "#,###,##0.00")
             ' Black marks the box as no longer being edited; the Enter handler turns it blue.
             Tx34.ForeColor = Color.Black
         Else
@@ -119,9 +119,9 @@ Partial Public Class BRAVERIX_Lease
         End If
 
         If IsNumeric(Tx35.Text) Then
-            Utl_Ref = Val(Tx35.Text)
+            Utl_Ref = Val(Replace(Tx35.Text, ",", ""))
             Tx35.MaxLength = 12
-            Tx35.Text = Format(Val(Tx35.Text), "#,###,##0.00")
+            Tx35.Text = Format(Val(Replace(Tx35.Text, ",", "")), "#,###,##0.00")
             Tx35.ForeColor = Color.Black
         Else
             MsgBox("Utility Refund must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -186,9 +186,9 @@ Partial Public Class BRAVERIX_Lease
         End If
 
         If IsNumeric(Tx36.Text) Then
-            Sec_Dep = Val(Tx36.Text)
+            Sec_Dep = Val(Replace(Tx36.Text, ",", ""))
             Tx36.MaxLength = 12
-            Tx36.Text = Format(Val(Tx36.Text), "#,###,##0.00")
+            Tx36.Text = Format(Val(Replace(Tx36.Text, ",", "")), "#,###,##0.00")
             Tx36.ForeColor = Color.Black
         Else
             MsgBox("Security Deposit must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -253,9 +253,9 @@ Partial Public Class BRAVERIX_Lease
         End If
 
         If IsNumeric(Tx37.Text) Then
-            Pro_Rate = Val(Tx37.Text)
+            Pro_Rate = Val(Replace(Tx37.Text, ",", ""))
             Tx37.MaxLength = 12
-            Tx37.Text = Format(Val(Tx37.Text), "#,###,##0.00")
+            Tx37.Text = Format(Val(Replace(Tx37.Text, ",", "")), "#,###,##0.00")
             Tx37.ForeColor = Color.Black
         Else
             MsgBox("1st Month Pro-Rated Rent must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -402,7 +402,7 @@ Partial Public Class BRAVERIX_Lease
             Tx39.ForeColor = Color.Black
 
             MsgBox("Member #9 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
-            Tx3.Focus()
+            Tx38.Focus()
         ElseIf Tx39.Text.Trim = "" And Tnt9.Trim = "" Then
             Tx39.Text = ""
             Tx39.MaxLength = 10
@@ -604,7 +604,7 @@ Partial Public Class BRAVERIX_Lease
             Tx42.ForeColor = Color.Black
 
             MsgBox("Member #10 - Name must be filled In!", MsgBoxStyle.Exclamation, " Entry Validation ...")
-            Tx3.Focus()
+            Tx41.Focus()
         ElseIf Tx42.Text.Trim = "" And Tnt10.Trim = "" Then
             Tx42.Text = ""
             Tx42.MaxLength = 10
@@ -732,8 +732,8 @@ Partial Public Class BRAVERIX_Lease
     End Sub
 
     ''' <summary>
-    ''' The renewal date is optional: a blank box sets Renw_Dt to "". There is no length test before
-    ''' the rearrangement here, so IsDate on the YYYY,MM,DD string is the only check.
+    ''' The renewal date is optional: a blank box sets Renw_Dt to "". Otherwise it must be eight
+    ''' characters that IsDate accepts once they are rearranged as YYYY,MM,DD.
     ''' </summary>
     Private Sub Tx44_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx44.Validating
 
@@ -743,7 +743,7 @@ Partial Public Class BRAVERIX_Lease
         Else
             Dim Tst As String = Mid(Tx44.Text, 5, 4) & "," & Mid(Tx44.Text, 1, 2) & "," & Mid(Tx44.Text, 3, 2)
 
-            If IsDate(Tst) = True Then
+            If Len(Trim(Tx44.Text)) = 8 And IsDate(Tst) = True Then
                 ' As with the birth dates, the stored value is the bare MMDDYYYY digits and the
                 ' shown text gets slashes.
                 Renw_Dt = Tx44.Text.Trim

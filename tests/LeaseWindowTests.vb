@@ -67,6 +67,21 @@ Public Class LeaseWindowTests
     End Sub
 
     <Fact>
+    Public Sub The_renewal_date_is_eight_digits_of_a_real_date()
+        Dim Shown As New List(Of String)
+        Run(Sub()
+                Dim F As BRAVERIX_Lease = Lease()
+                Type(F.Tx44, "0201202")
+                Shown.AddRange({F.Tx44.Text, Renw_Dt})
+                Type(F.Tx44, "02012025")
+                Shown.Add(F.Tx44.Text)
+            End Sub)
+        Assert.Equal({"Renewal Effective Date is not a valid date!"}, Messages)
+        Assert.Equal({"", "", "02/01/2025"}, Shown)
+        Assert.Equal("02012025", Renw_Dt)
+    End Sub
+
+    <Fact>
     Public Sub Amounts_are_shown_grouped_edited_plain_a_blank_is_0_and_text_is_refused()
         Dim Shown As New List(Of String)
         Run(Sub()
@@ -77,6 +92,8 @@ Public Class LeaseWindowTests
                 Shown.Add(F.Tx31.Text)
                 Press(F.Tx31, Keys.Down)
                 Shown.Add(Mkt)
+                Type(F.Tx31, "2,500")
+                Shown.Add(Mkt)
                 Type(F.Tx31, "abc")
                 Shown.Add(F.Tx31.Text)
                 Shown.Add(Mkt)
@@ -84,7 +101,7 @@ Public Class LeaseWindowTests
                 Shown.Add(F.Tx32.Text)
             End Sub)
         Assert.Equal({"Note Rate Rent must be numeric!"}, Messages)
-        Assert.Equal({"1,250.50", "1250.50", "1250.5", "0.00", "1250.5", "0.00"}, Shown)
+        Assert.Equal({"1,250.50", "1250.50", "1250.5", "2500", "0.00", "2500", "0.00"}, Shown)
     End Sub
 
     <Fact>
