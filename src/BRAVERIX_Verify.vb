@@ -443,13 +443,13 @@ Module BRAVERIX_Verify
     ''' the globals keep the previous project's values. Errors only show a message box.
     ''' </summary>
     Public Sub Load_Project()
+        Dim conn2 As OleDbConnection
         Try
 
             '*******************************************************
             'Load Project Information
             '*******************************************************
             'Get Current Project Record ID Information
-            Dim conn2 As OleDbConnection
             Dim cmd2 As OleDbCommand
             Dim dr2 As OleDbDataReader
             Sql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
@@ -493,10 +493,11 @@ Module BRAVERIX_Verify
                 Term_Reason = dr2("Term_Reason")
                 Flood_Plain = dr2("Flood_Plain")
             End If
-            conn2.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+        ' Closed after the Try, so that a column that fails its conversion leaves no open file.
+        conn2.Close()
     End Sub
     ''' <summary>
     ''' Checks the lease entry globals before a save and reports through Cncl: 0 means valid, 1
@@ -1310,9 +1311,10 @@ Module BRAVERIX_Verify
 
     ''' <summary>
     ''' Runs when the project file reports version 2010-1, and its steps match Conv_Proj_Info. It
-    ''' holds the sixteen columns of every row from PROJINFO.MDB in memory, copies the
-    ''' PROJECTINFO.M03 template to PROJECTINFO.MDB, then inserts each held row with fixed defaults
-    ''' for the later columns. Row capacity is again 101, and errors end in a message box.
+    ''' holds the sixteen columns of every row from PROJECTINFO.MDB in memory, saves that file as
+    ''' PROJECTINFO.OLD, copies the PROJECTINFO.M03 template to PROJECTINFO.MDB, then inserts each
+    ''' held row with fixed defaults for the later columns. Row capacity is again 101, and errors
+    ''' end in a message box.
     ''' </summary>
     Private Sub Conv_Proj_Info_1()
         Dim strSql As String
@@ -1339,9 +1341,7 @@ Module BRAVERIX_Verify
             Dim conn2 As OleDbConnection
             Dim cmd2 As OleDbCommand
             Dim dr2 As OleDbDataReader
-            ' The source here is PROJINFO.MDB, not the PROJECTINFO.MDB whose version started this
-            ' routine.
-            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
+            strSql = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & App_Path & "/PROJECTINFO.MDB;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;"
             conn2 = New OleDbConnection(strSql)
             strSql = "Select * From [Proj]"
             cmd2 = New OleDbCommand(strSql, conn2)
@@ -1373,6 +1373,13 @@ Module BRAVERIX_Verify
                 MessageBox.Show("Indiana Lease Project Master files are missing!", "Converting SYS Information ...", MessageBoxButtons.OK)
                 End
             End If
+            ' The live file is kept as .OLD before the template takes its place, as in
+            ' Conv_Proj_Info_2.
+            If System.IO.File.Exists(App_Path & "/PROJECTINFO.OLD") = True Then
+                System.IO.File.Delete(App_Path & "/PROJECTINFO.OLD")
+            End If
+            System.IO.File.Copy(App_Path & "/PROJECTINFO.MDB", App_Path & "/PROJECTINFO.OLD")
+            System.IO.File.Delete(App_Path & "/PROJECTINFO.MDB")
             System.IO.File.Copy(App_Path & "/PROJECTINFO.M03", App_Path & "/PROJECTINFO.MDB")
 
             '--------------------
@@ -2539,7 +2546,7 @@ Module BRAVERIX_Verify
             Save_Chk = 1
         ElseIf T_Tnt5.Trim <> Tnt5.Trim Then
             Save_Chk = 1
-        ElseIf T_Tnt6.Trim <> Tnt6 Then
+        ElseIf T_Tnt6.Trim <> Tnt6.Trim Then
             Save_Chk = 1
         ElseIf T_Tnt7.Trim <> Tnt7.Trim Then
             Save_Chk = 1

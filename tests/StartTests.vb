@@ -63,21 +63,23 @@ Public Class StartTests
         Assert.Equal({"5", "3", "Ann Lee", "03151990", "450", "", "0", "02012024"}, {Tnt("Tnt_ID"), Tnt("Proj_ID"), Tnt("Tnt1"), Tnt("Tnt1_BD"), Tnt("Note_Rate"), Tnt("Tnt9"), Tnt("PR"), Tnt("Lease_Renewal")}.Select(Function(V) V.ToString()))
     End Sub
 
-    ' 02202011 rebuilds without Exterm (every project gets 2); 09052017 keeps it.
+    ' 2010-1 keeps the sixteen first columns; 2010-2 of 02202011 rebuilds without Exterm (every
+    ' project gets 2); 09052017 keeps it.
     <Theory>
-    <InlineData("02202011", 2)>
-    <InlineData("09052017", 1)>
-    Public Sub PROJECTINFO_2010_2_is_upgraded_and_kept_as_OLD(ByVal Dte As String, ByVal Exterm As Integer)
+    <InlineData("2010-1", "", "0", "", 2)>
+    <InlineData("2010-2", "02202011", "5", "Moved", 2)>
+    <InlineData("2010-2", "09052017", "5", "Moved", 1)>
+    Public Sub PROJECTINFO_2010_1_and_2010_2_are_upgraded_and_kept_as_OLD(ByVal Ver As String, ByVal Dte As String, ByVal Late_Fee As String, ByVal Term_Reason As String, ByVal Exterm As Integer)
         ReadyApp()
-        Exec("PROJECTINFO.MDB", "Update Updt Set Ver = '2010-2', Dte = '" & Dte & "'; Update Proj Set P_Nm = 'Elm Row', Late_Fee = 5, Term_Reason = 'Moved', Exterm = 1 Where ID = 7")
+        Exec("PROJECTINFO.MDB", "Update Updt Set Ver = '" & Ver & "', Dte = '" & Dte & "'; Update Proj Set P_Nm = 'Elm Row', Late_Fee = 5, Term_Reason = 'Moved', Exterm = 1 Where ID = 7")
 
         Run(AddressOf Get_Sys_Info)
 
         Assert.Empty(Messages)
-        Assert.Equal("2010-2", Query("PROJECTINFO.OLD", "Select Ver From Updt").Rows(0)(0))
+        Assert.Equal(Ver, Query("PROJECTINFO.OLD", "Select Ver From Updt").Rows(0)(0))
         Assert.Equal("2010-3", Query("PROJECTINFO.MDB", "Select Ver From Updt").Rows(0)(0))
         Dim Proj As DataRow = Query("PROJECTINFO.MDB", "Select * From Proj Where ID = 7").Rows(0)
-        Assert.Equal({"Elm Row", "5", "Moved", Exterm.ToString()}, {Proj("P_Nm"), Proj("Late_Fee"), Proj("Term_Reason"), Proj("Exterm")}.Select(Function(V) V.ToString()))
+        Assert.Equal({"Elm Row", Late_Fee, Term_Reason, Exterm.ToString()}, {Proj("P_Nm"), Proj("Late_Fee"), Proj("Term_Reason"), Proj("Exterm")}.Select(Function(V) V.ToString()))
         Assert.Equal(100, Query("PROJECTINFO.MDB", "Select * From Proj").Rows.Count)
     End Sub
 
