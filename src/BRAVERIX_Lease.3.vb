@@ -537,7 +537,7 @@ Partial Public Class BRAVERIX_Lease
             Bas = Val(Replace(Tx30.Text, ",", ""))
             ' Twelve characters leaves room for the group separators that the display format adds.
             Tx30.MaxLength = 12
-            Tx30.Text = Format(Val(Replace(Tx30.Text, ",", "")), "#,###,##0.00")
+            Tx30.Text = Format(Bas, "#,###,##0.00")
             Tx30.ForeColor = Color.Black
         Else
             ' On non-numeric input, Bas keeps the value it held before, while the box is reset to
@@ -555,7 +555,7 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx31.Text) Then
             Mkt = Val(Replace(Tx31.Text, ",", ""))
             Tx31.MaxLength = 12
-            Tx31.Text = Format(Val(Replace(Tx31.Text, ",", "")), "#,###,##0.00")
+            Tx31.Text = Format(Mkt, "#,###,##0.00")
             Tx31.ForeColor = Color.Black
         Else
             MsgBox("Note Rate Rent must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -570,7 +570,7 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx32.Text) Then
             Utl = Val(Replace(Tx32.Text, ",", ""))
             Tx32.MaxLength = 12
-            Tx32.Text = Format(Val(Replace(Tx32.Text, ",", "")), "#,###,##0.00")
+            Tx32.Text = Format(Utl, "#,###,##0.00")
             Tx32.ForeColor = Color.Black
         Else
             MsgBox("Utility Allowance must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -586,7 +586,7 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx33.Text) Then
             GMC = Val(Replace(Tx33.Text, ",", ""))
             Tx33.MaxLength = 12
-            Tx33.Text = Format(Val(Replace(Tx33.Text, ",", "")), "#,###,##0.00")
+            Tx33.Text = Format(GMC, "#,###,##0.00")
             Tx33.ForeColor = Color.Black
         Else
             MsgBox("Gross Tenant Contribution must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")

@@ -43,7 +43,7 @@ Partial Public Class BRAVERIX_Lease
             ' 9,999,999.99 is 12.
             Tx34.MaxLength = 12
             ' For example, 1234.5 is shown as 1,234.50 and a blank box as 0.00.
-            Tx34.Text = Format(Val(Replace(Tx34.Text, ",", "")), "#,###,##0.00")
+            Tx34.Text = Format(Tnt_Rnt, "#,###,##0.00")
             ' Black marks the box as no longer being edited; the Enter handler turns it blue.
             Tx34.ForeColor = Color.Black
         Else
@@ -121,7 +121,7 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx35.Text) Then
             Utl_Ref = Val(Replace(Tx35.Text, ",", ""))
             Tx35.MaxLength = 12
-            Tx35.Text = Format(Val(Replace(Tx35.Text, ",", "")), "#,###,##0.00")
+            Tx35.Text = Format(Utl_Ref, "#,###,##0.00")
             Tx35.ForeColor = Color.Black
         Else
             MsgBox("Utility Refund must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -188,7 +188,7 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx36.Text) Then
             Sec_Dep = Val(Replace(Tx36.Text, ",", ""))
             Tx36.MaxLength = 12
-            Tx36.Text = Format(Val(Replace(Tx36.Text, ",", "")), "#,###,##0.00")
+            Tx36.Text = Format(Sec_Dep, "#,###,##0.00")
             Tx36.ForeColor = Color.Black
         Else
             MsgBox("Security Deposit must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
@@ -255,7 +255,7 @@ Partial Public Class BRAVERIX_Lease
         If IsNumeric(Tx37.Text) Then
             Pro_Rate = Val(Replace(Tx37.Text, ",", ""))
             Tx37.MaxLength = 12
-            Tx37.Text = Format(Val(Replace(Tx37.Text, ",", "")), "#,###,##0.00")
+            Tx37.Text = Format(Pro_Rate, "#,###,##0.00")
             Tx37.ForeColor = Color.Black
         Else
             MsgBox("1st Month Pro-Rated Rent must be numeric!", MsgBoxStyle.Exclamation, " Entry Validation ...")
