@@ -171,7 +171,7 @@ Public Class BRAVERIX_ProjSel
 
         Else
 
-            MsgBox("Project has not been selected!", 0 + 64, " Project Selection ...")
+            MsgBox("Project has not been selected!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, " Project Selection ...")
 
         End If
 
@@ -205,7 +205,7 @@ Public Class BRAVERIX_ProjSel
             ' the cursor.
             BRAVERIX_ProjInfo.ShowDialog()
         Else
-            MsgBox("Project has not been selected!", 0 + 64, " Project Selection ...")
+            MsgBox("Project has not been selected!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, " Project Selection ...")
         End If
         Me.Cursor = Cursors.Default
 

@@ -9,7 +9,7 @@ Public Class BRAVERIX_Rhead
         Dim RHead As String = ListBox1.Text
 
         If ListBox1.SelectedItems.Count = 0 Then
-            MsgBox("Relationship has not been selected!", 0 + 64, " Relationship to Head ...")
+            MsgBox("Relationship has not been selected!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, " Relationship to Head ...")
             Exit Sub
         End If
 

@@ -142,7 +142,7 @@ Public Class BRAVERIX_TntSel
             Me.Cursor = Cursors.Default
             Me.Close()
         Else
-            MsgBox("Lease has not been selected!", 0 + 64, " Lease Selection ...")
+            MsgBox("Lease has not been selected!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, " Lease Selection ...")
         End If
 
     End Sub
