@@ -149,7 +149,6 @@ Module BRAVERIX_Verify
             ' default, so a comma inside quotes stays within one field.
             MyReader.TextFieldType = FileIO.FieldType.Delimited
             MyReader.SetDelimiters(",")
-            Dim i As Integer
 
             ' EndOfData is checked before each read, so an empty file assigns nothing and the
             ' globals keep the values Get_Sys_Info gave them.
@@ -215,7 +214,6 @@ Module BRAVERIX_Verify
                 ' Fill loads the existing rows mainly to give the table its columns; the new row
                 ' is added beside them.
                 da.Fill(ds, "Sys_Info")
-                myTable = New DataTable
                 myTable = ds.Tables("Sys_Info")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -366,7 +364,6 @@ Module BRAVERIX_Verify
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
-                Dim strUpdate As String
                 Dim i1 As Integer
 
                 da = New OleDbDataAdapter
@@ -377,7 +374,6 @@ Module BRAVERIX_Verify
                 newconn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Proj")
-                myTable = New DataTable
                 myTable = ds.Tables("Proj")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -841,7 +837,6 @@ Module BRAVERIX_Verify
             ' search on and throws MissingPrimaryKeyException.
             da.FillSchema(ds, SchemaType.Source, "Tnt_Info")
             da.Fill(ds, "Tnt_Info")
-            myTable = New DataTable
             myTable = ds.Tables("Tnt_Info")
             myRow = myTable.NewRow()
             ' Find returns Nothing when no row has this ID, and BeginEdit on the next line then
@@ -1000,7 +995,6 @@ Module BRAVERIX_Verify
                 conn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Tnt_Info")
-                myTable = New DataTable
                 myTable = ds.Tables("Tnt_Info")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -1228,7 +1222,6 @@ Module BRAVERIX_Verify
                 ' LAN.
                 da.FillSchema(ds, SchemaType.Source, "SYS_Info")
                 da.Fill(ds, "SYS_Info")
-                myTable = New DataTable
                 myTable = ds.Tables("SYS_Info")
                 myRow = myTable.NewRow()
                 ' Find returns Nothing when no row's key equals LAN, and BeginEdit then throws
@@ -1388,7 +1381,6 @@ Module BRAVERIX_Verify
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
-                Dim strUpdate As String
                 Dim i1 As Integer
 
                 da = New OleDbDataAdapter
@@ -1398,7 +1390,6 @@ Module BRAVERIX_Verify
                 newconn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Proj")
-                myTable = New DataTable
                 myTable = ds.Tables("Proj")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -1558,7 +1549,6 @@ Module BRAVERIX_Verify
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
-                Dim strUpdate As String
                 Dim i1 As Integer
 
                 da = New OleDbDataAdapter
@@ -1568,7 +1558,6 @@ Module BRAVERIX_Verify
                 newconn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Proj")
-                myTable = New DataTable
                 myTable = ds.Tables("Proj")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -1723,7 +1712,6 @@ Module BRAVERIX_Verify
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
-                Dim strUpdate As String
                 Dim i1 As Integer
 
                 da = New OleDbDataAdapter
@@ -1733,7 +1721,6 @@ Module BRAVERIX_Verify
                 newconn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Proj")
-                myTable = New DataTable
                 myTable = ds.Tables("Proj")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -1935,7 +1922,6 @@ Module BRAVERIX_Verify
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
-                Dim strUpdate As String
                 Dim i As Integer
 
                 da = New OleDbDataAdapter
@@ -1945,7 +1931,6 @@ Module BRAVERIX_Verify
                 newconn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Tnt_Info")
-                myTable = New DataTable
                 myTable = ds.Tables("Tnt_Info")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -2175,7 +2160,6 @@ Module BRAVERIX_Verify
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
-                Dim strUpdate As String
                 Dim i As Integer
 
                 da = New OleDbDataAdapter
@@ -2185,7 +2169,6 @@ Module BRAVERIX_Verify
                 newconn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Tnt_Info")
-                myTable = New DataTable
                 myTable = ds.Tables("Tnt_Info")
                 'Add new Record
                 myRow = myTable.NewRow()
@@ -2425,7 +2408,6 @@ Module BRAVERIX_Verify
             Using newconn As New OleDbConnection(strSql)
                 Dim da As OleDbDataAdapter, ds As DataSet, myTable As DataTable, myRow As DataRow
                 Dim cb As OleDb.OleDbCommandBuilder
-                Dim strUpdate As String
                 Dim i As Integer
 
                 da = New OleDbDataAdapter
@@ -2435,7 +2417,6 @@ Module BRAVERIX_Verify
                 newconn.Open()
                 ds = New DataSet
                 da.Fill(ds, "Tnt_Info")
-                myTable = New DataTable
                 myTable = ds.Tables("Tnt_Info")
                 'Add new Record
                 myRow = myTable.NewRow()
