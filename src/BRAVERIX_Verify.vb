@@ -100,9 +100,6 @@ Module BRAVERIX_Verify
             ElseIf Cncl = 3 Then
                 Conv_Proj_Info_3()
                 Cncl = 0
-            ElseIf Cncl = 3 Then
-                Conv_Proj_Info_3()
-                Cncl = 0
             End If
         End If
         'Update Tenant Database
@@ -1832,7 +1829,7 @@ Module BRAVERIX_Verify
         Dim GMC As Double() = New Double(20000) {}
         Dim G_Rent As Double() = New Double(20000) {}
         Dim G_Ref As Double() = New Double(20000) {}
-        Dim sed_Dep As Double() = New Double(20000) {}
+        Dim Sec_Dep As Double() = New Double(20000) {}
         Dim Bas As Double() = New Double(20000) {}
         Dim Mkt As Double() = New Double(20000) {}
         Dim Utl As Double() = New Double(20000) {}
@@ -1900,7 +1897,7 @@ Module BRAVERIX_Verify
                 GMC(x) = Val(dr("GMC"))
                 G_Rent(x) = Val(dr("TMR"))
                 G_Ref(x) = Val(dr("UR"))
-                sed_Dep(x) = Val(dr("SD"))
+                Sec_Dep(x) = Val(dr("SD"))
                 Bas(x) = Val(dr("Bas"))
                 ' The old layout's Note column becomes Note_Rate in the new one.
                 Mkt(x) = Val(dr("Note"))
@@ -1991,7 +1988,7 @@ Module BRAVERIX_Verify
                         myRow("UR") = G_Ref(i)
                         ' PR has no source column in the old layout and is written as 0.
                         myRow("PR") = 0
-                        myRow("SD") = sed_Dep(i)
+                        myRow("SD") = Sec_Dep(i)
                         myRow("Bas") = Bas(i)
                         myRow("Note_Rate") = Mkt(i)
                         myRow("UA") = Utl(i)
@@ -2067,7 +2064,7 @@ Module BRAVERIX_Verify
         Dim GMC As Double() = New Double(20000) {}
         Dim G_Rent As Double() = New Double(20000) {}
         Dim G_Ref As Double() = New Double(20000) {}
-        Dim sed_Dep As Double() = New Double(20000) {}
+        Dim Sec_Dep As Double() = New Double(20000) {}
         Dim Prt_Rnt As Double() = New Double(20000) {}
         Dim Bas As Double() = New Double(20000) {}
         Dim Mkt As Double() = New Double(20000) {}
@@ -2132,7 +2129,7 @@ Module BRAVERIX_Verify
                 GMC(x) = Val(dr("GMC"))
                 G_Rent(x) = Val(dr("TMR"))
                 G_Ref(x) = Val(dr("UR"))
-                sed_Dep(x) = Val(dr("SD"))
+                Sec_Dep(x) = Val(dr("SD"))
                 ' PR exists in this source layout, so its value is kept rather than reset to 0.
                 Prt_Rnt(x) = Val(dr("PR"))
                 Bas(x) = Val(dr("Bas"))
@@ -2228,7 +2225,7 @@ Module BRAVERIX_Verify
                         myRow("TMR") = G_Rent(i)
                         myRow("UR") = G_Ref(i)
                         myRow("PR") = Prt_Rnt(i)
-                        myRow("SD") = sed_Dep(i)
+                        myRow("SD") = Sec_Dep(i)
                         myRow("Bas") = Bas(i)
                         myRow("Note_Rate") = Mkt(i)
                         myRow("UA") = Utl(i)
@@ -2300,7 +2297,7 @@ Module BRAVERIX_Verify
         Dim GMC As Double() = New Double(20000) {}
         Dim G_Rent As Double() = New Double(20000) {}
         Dim G_Ref As Double() = New Double(20000) {}
-        Dim sed_Dep As Double() = New Double(20000) {}
+        Dim Sec_Dep As Double() = New Double(20000) {}
         Dim Prt_Rnt As Double() = New Double(20000) {}
         Dim Bas As Double() = New Double(20000) {}
         Dim Mkt As Double() = New Double(20000) {}
@@ -2373,7 +2370,7 @@ Module BRAVERIX_Verify
                 GMC(x) = Val(dr("GMC"))
                 G_Rent(x) = Val(dr("TMR"))
                 G_Ref(x) = Val(dr("UR"))
-                sed_Dep(x) = Val(dr("SD"))
+                Sec_Dep(x) = Val(dr("SD"))
                 Prt_Rnt(x) = Val(dr("PR"))
                 Bas(x) = Val(dr("Bas"))
                 Mkt(x) = Val(dr("Note_Rate"))
@@ -2476,7 +2473,7 @@ Module BRAVERIX_Verify
                         myRow("GMC") = GMC(i)
                         myRow("TMR") = G_Rent(i)
                         myRow("UR") = G_Ref(i)
-                        myRow("SD") = sed_Dep(i)
+                        myRow("SD") = Sec_Dep(i)
                         myRow("PR") = Prt_Rnt(i)
                         myRow("Bas") = Bas(i)
                         myRow("Note_Rate") = Mkt(i)
