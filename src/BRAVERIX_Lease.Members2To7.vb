@@ -1,8 +1,3 @@
-Imports System.ComponentModel
-Imports System.Security.Cryptography
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
-Imports System.Data.SqlClient
 Partial Public Class BRAVERIX_Lease
     Inherits System.Windows.Forms.Form
 

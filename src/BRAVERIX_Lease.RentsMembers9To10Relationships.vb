@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 Partial Public Class BRAVERIX_Lease
     Inherits System.Windows.Forms.Form
 

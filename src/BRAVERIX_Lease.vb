@@ -1,6 +1,3 @@
-Imports CrystalDecisions.Shared
-Imports CrystalDecisions.CrystalReports.Engine
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class BRAVERIX_Lease
     Inherits System.Windows.Forms.Form

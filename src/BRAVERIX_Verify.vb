@@ -1,15 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports System.Globalization 'Allows formatted dates
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.ReportSource
-Imports CrystalDecisions.Shared
-Imports CrystalDecisions.Windows.Forms
-Imports System.Drawing.Printing
-Imports System
-Imports System.IO
-Imports System.Data
 Imports System.Data.OleDb
 
 
