@@ -75,7 +75,7 @@ Partial Public Class BRAVERIX_Lease
 
     Private Sub Tx23_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tx23.Enter
         Tx23.ForeColor = Color.Blue
-        ' The household-head flag box gets the same 30-character limit as the name boxes and keeps
+        ' The relationship box gets the same 30-character limit as the name boxes and keeps
         ' its text unformatted.
         Tx23.MaxLength = 30
         Tx23.SelectionStart = 0
@@ -392,7 +392,7 @@ Partial Public Class BRAVERIX_Lease
     End Sub
 
     Private Sub Tx23_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx23.Validating
-        ' Stores the Member #7 household-head flag trimmed, with no check of its content.
+        ' Stores the Member #7 relationship to the head trimmed, with no check of its content.
         Tnt7_RHead = Tx23.Text.Trim
         Tx23.ForeColor = Color.Black
     End Sub
@@ -444,7 +444,7 @@ Partial Public Class BRAVERIX_Lease
     End Sub
 
     Private Sub Tx26_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Tx26.Validating
-        ' Stores the Member #8 household-head flag trimmed, the same way as Tnt7_RHead.
+        ' Stores the Member #8 relationship to the head trimmed, the same way as Tnt7_RHead.
         Tnt8_RHead = Tx26.Text.Trim
         Tx26.ForeColor = Color.Black
     End Sub

@@ -17,8 +17,6 @@ Partial Public Class BRAVERIX_Lease
         End Try
     End Sub
 
-    'Required by the Windows Form Designer
-
     ''' <summary>
     ''' Runs when focus leaves the rent box. It turns the typed text into a number in Tnt_Rnt and
     ''' shows it again with grouping. Tx35, Tx36 and Tx37 repeat the same steps for their own
