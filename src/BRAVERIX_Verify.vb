@@ -825,7 +825,6 @@ Module BRAVERIX_Verify
             da.FillSchema(ds, SchemaType.Source, "Tnt_Info")
             da.Fill(ds, "Tnt_Info")
             myTable = ds.Tables("Tnt_Info")
-            myRow = myTable.NewRow()
             ' Find returns Nothing when no row has this ID, and BeginEdit on the next line then
             ' throws.
             myRow = myTable.Rows.Find(Tnt_ID)
